@@ -97,6 +97,15 @@ Public Class Form7Tests
     End Sub
 
     <Fact>
+    Public Sub PutIniThenGetIniReadsTheValueBack()
+        Dim form As New Form7
+        Dim ini As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        form.PutIni("config", "mode", "UTF-8", ini)
+        Assert.Equal("UTF-8", form.GetIni("Config", "MODE", "none", ini))
+        Assert.Equal("none", form.GetIni("config", "other", "none", ini))
+    End Sub
+
+    <Fact>
     Public Sub VersionDialogShowsTheVersion()
         Dim dialog As New Form1
         Dim program As AssemblyName = GetType(Form1).Assembly.GetName()
