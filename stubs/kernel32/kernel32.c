@@ -109,8 +109,11 @@ int WritePrivateProfileStringA(const char *section, const char *key, const char 
     const char *line = find_key(old, section, key, &found_value, &found_end, &section_end);
     /* The new line replaces the key's line, goes after the section's last key, or ends the file. */
     const char *cut = line ? line : section_end ? section_end : old + strlen(old);
-    const char *rest = line ? strchr(line, '\n') : cut;
-    rest = rest ? rest + (line != NULL) : old + strlen(old);
+    const char *rest = cut;
+    if (line) {
+        rest = strchr(line, '\n');
+        rest = rest ? rest + 1 : old + strlen(old);
+    }
     FILE *f = fopen(file, "wb");
     if (!f) {
         free(text);
