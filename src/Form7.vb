@@ -69,7 +69,7 @@ Public Class Form7
         kekkabun = ""
         Dim counter As Integer = 0
         Try
-            For jj = 0 To nangyou
+            For jj = 0 To nangyou - 1
                 '文字取り出し
                 shorimoji = okikae(jj)
                 '指定されているすべてのtxtを含む場合実施
@@ -217,6 +217,7 @@ Public Class Form7
     Public Sub ChikanSuruchika(ByVal chikanMode As Integer)
         '■結果格納変数の初期化
         okikae.Clear()
+        nangyou = 0
         ' An empty search string stops here. okikae has already been cleared, so chikan is not
         ' run.
         If txtTaisho.Text = "" Then
