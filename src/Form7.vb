@@ -247,8 +247,8 @@ Public Class Form7
     End Sub
 
     Private Sub TextBox1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TextBox1.DragDrop, DataGridView1.DragDrop
-        Dim result As String
-        Dim ffff As Integer
+        Dim filePath As String
+        Dim fileIndex As Integer
         Dim fileReader As StreamReader
         Dim fileCount As Integer = e.Data.GetData(DataFormats.FileDrop).length
         Dim kekkabunsuka As String = ""
@@ -261,20 +261,19 @@ Public Class Form7
         '実行結果表示領域を左揃えに戻す
         TextBox1.TextAlign = HorizontalAlignment.Left
         '置換実行
-        ffff = 0
+        fileIndex = 0
         DataGridView1.Visible = True
-        ' The rows are cleared before the loop, so row index ffff lines up with the file index
-        ' used below.
+        ' The rows are cleared before the loop, so each file's row index is its fileIndex.
         DataGridView1.Rows.Clear()
-        While ffff < fileCount
-            result = e.Data.GetData(DataFormats.FileDrop)(ffff)
+        While fileIndex < fileCount
+            filePath = e.Data.GetData(DataFormats.FileDrop)(fileIndex)
             'ファイルを開く（Shift_JIS, UTF-8対応）
             If ComboBox1.SelectedIndex = 0 Then
-                fileReader = New System.IO.StreamReader(result, System.Text.Encoding.GetEncoding("Shift-JIS"))
+                fileReader = New System.IO.StreamReader(filePath, System.Text.Encoding.GetEncoding("Shift-JIS"))
             Else
                 ' StreamReader detects and drops a byte order mark by default, so a BOM is not
                 ' treated as part of the first line.
-                fileReader = New System.IO.StreamReader(result, System.Text.Encoding.GetEncoding("UTF-8"))
+                fileReader = New System.IO.StreamReader(filePath, System.Text.Encoding.GetEncoding("UTF-8"))
             End If
             ' TextBox1 carries the file text into ChikanSuruchika, and chikan puts the replaced
             ' text back into TextBox1. That text is what gets written below, so reading, replacing
@@ -285,13 +284,13 @@ Public Class Form7
             If ComboBox1.SelectedIndex = 0 Then
                 ' False means the file is overwritten, not appended to. It is written right after
                 ' being read, with no copy kept.
-                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(ffff), False, System.Text.Encoding.GetEncoding("Shift_JIS"))
+                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(fileIndex), False, System.Text.Encoding.GetEncoding("Shift_JIS"))
                 fileWriter.Write(TextBox1.Text)
                 fileWriter.Close()
             Else
                 ' The UTF-8 encoding from GetEncoding emits a preamble, so files saved in UTF-8
                 ' start with a BOM.
-                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(ffff), False, System.Text.Encoding.GetEncoding("UTF-8"))
+                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(fileIndex), False, System.Text.Encoding.GetEncoding("UTF-8"))
                 fileWriter.Write(TextBox1.Text)
                 fileWriter.Close()
             End If
@@ -299,16 +298,16 @@ Public Class Form7
             DataGridView1.Rows.Add()
             ' DataGridViewに追加
 
-            Dim tmp As String = result
+            Dim tmp As String = filePath
             ' 今開いているファイル名だけ取り出す処理
             ' ファイル名だけを置き換い文字列から抜く
             tmp = tmp.Remove(0, tmp.LastIndexOf("\") + 1)
             ' DataGridViewの任意の行列にデータを挿入
-            DataGridView1.Item(0, ffff).Value = tmp
+            DataGridView1.Item(0, fileIndex).Value = tmp
             ' chikanKekka was just set by chikan for this file.
-            DataGridView1.Item(1, ffff).Value = chikanKekka
-            kekkabunsuka = kekkabunsuka + vbCrLf + result + chikanKekka
-            ffff += 1
+            DataGridView1.Item(1, fileIndex).Value = chikanKekka
+            kekkabunsuka = kekkabunsuka + vbCrLf + filePath + chikanKekka
+            fileIndex += 1
         End While
         '文字列の大掃除
         kekkabunsuka = kekkabunsuka.Remove(0, 2)
