@@ -298,12 +298,11 @@ Public Class Form7
             DataGridView1.Rows.Add()
             ' DataGridViewに追加
 
-            Dim tmp As String = filePath
             ' 今開いているファイル名だけ取り出す処理
             ' ファイル名だけを置き換い文字列から抜く
-            tmp = tmp.Remove(0, tmp.LastIndexOf("\") + 1)
+            Dim fileName As String = filePath.Remove(0, filePath.LastIndexOf("\") + 1)
             ' DataGridViewの任意の行列にデータを挿入
-            DataGridView1.Item(0, fileIndex).Value = tmp
+            DataGridView1.Item(0, fileIndex).Value = fileName
             ' chikanKekka was just set by chikan for this file.
             DataGridView1.Item(1, fileIndex).Value = chikanKekka
             kekkabunsuka = kekkabunsuka + vbCrLf + filePath + chikanKekka
