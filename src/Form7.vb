@@ -284,13 +284,13 @@ Public Class Form7
             If ComboBox1.SelectedIndex = 0 Then
                 ' False means the file is overwritten, not appended to. It is written right after
                 ' being read, with no copy kept.
-                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(fileIndex), False, System.Text.Encoding.GetEncoding("Shift_JIS"))
+                Dim fileWriter As New StreamWriter(filePath, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
                 fileWriter.Write(TextBox1.Text)
                 fileWriter.Close()
             Else
                 ' The UTF-8 encoding from GetEncoding emits a preamble, so files saved in UTF-8
                 ' start with a BOM.
-                Dim fileWriter As New StreamWriter(e.Data.GetData(DataFormats.FileDrop)(fileIndex), False, System.Text.Encoding.GetEncoding("UTF-8"))
+                Dim fileWriter As New StreamWriter(filePath, False, System.Text.Encoding.GetEncoding("UTF-8"))
                 fileWriter.Write(TextBox1.Text)
                 fileWriter.Close()
             End If
